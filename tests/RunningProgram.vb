@@ -48,9 +48,9 @@ Friend NotInheritable Class RunningProgram
     End Sub
 
     ' Raises an event the way Windows Forms does, through the control's protected On... method.
-    Public Shared Function Raise(target As Control, method As String, argument As Object) As Object
-        Return target.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(target, {argument})
-    End Function
+    Public Shared Sub Raise(target As Control, method As String, argument As Object)
+        target.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(target, {argument})
+    End Sub
 
     Public Function Ended() As Boolean
         Return uiThread.Join(TimeSpan.FromSeconds(15))
