@@ -23,12 +23,12 @@ Public Class frmMain
         Try
             If txtParams.Text = "" Then
                 myProcess.StartInfo.FileName = txtPath.Text
-                myProcess.Start()
+                If Not myProcess.Start() Then Exit Try
                 intProcessID = myProcess.Id.ToString
                 Else
                 myProcess.StartInfo.FileName = txtPath.Text
                 myProcess.StartInfo.Arguments = txtParams.Text
-                myProcess.Start()
+                If Not myProcess.Start() Then Exit Try
                 intProcessID = myProcess.Id.ToString
             End If
 
@@ -44,6 +44,7 @@ Public Class frmMain
         Catch ex As Exception
             MsgBox("An error was found while trying to execute your file." & Chr(13) & "Check your path and/or parameters to see if they are correctly typed." & Chr(13) & Chr(13) & "Please consider to provide feedback.", MsgBoxStyle.Exclamation)
         End Try
+        myProcess.Dispose()
 
         ' Parameters are cleared after every attempt, whether the start succeeded or failed.
         txtParams.Text = ""
@@ -51,12 +52,15 @@ Public Class frmMain
     End Sub
 
     Private Sub cmdAbout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAbout.Click
-        ' TopMost is switched off before the modal about box opens and is not restored afterwards.
+        ' TopMost is switched off while the modal about box is open and restored however it closes.
         If chkTopmost.Checked Then
             Me.TopMost = False
         End If
 
         frmAbout.ShowDialog()
+        If chkTopmost.Checked Then
+            Me.TopMost = True
+        End If
     End Sub
 
     Private Sub txtPath_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPath.DoubleClick
