@@ -4,7 +4,7 @@ Public Class frmMain
         ' If the dialog is cancelled, FileName stays empty, so the path box is cleared too.
         OpenFileDialog1.FileName = ""
         OpenFileDialog1.ShowDialog()
-        txtPath.Text = OpenFileDialog1.FileName.ToString
+        txtPath.Text = OpenFileDialog1.FileName
         txtParams.Text = ""
     End Sub
 
@@ -24,12 +24,12 @@ Public Class frmMain
             If txtParams.Text = "" Then
                 myProcess.StartInfo.FileName = txtPath.Text
                 If Not myProcess.Start() Then Exit Try
-                intProcessID = myProcess.Id.ToString
+                intProcessID = myProcess.Id
                 Else
                 myProcess.StartInfo.FileName = txtPath.Text
                 myProcess.StartInfo.Arguments = txtParams.Text
                 If Not myProcess.Start() Then Exit Try
-                intProcessID = myProcess.Id.ToString
+                intProcessID = myProcess.Id
             End If
 
             ' Polls until the started process exits; this handler and the form's other event
@@ -42,7 +42,7 @@ Public Class frmMain
 
 
         Catch ex As Exception
-            MsgBox("An error was found while trying to execute your file." & Chr(13) & "Check your path and/or parameters to see if they are correctly typed." & Chr(13) & Chr(13) & "Please consider to provide feedback.", MsgBoxStyle.Exclamation)
+            MsgBox("An error was found while trying to execute your file." & vbCr & "Check your path and/or parameters to see if they are correctly typed." & vbCr & vbCr & "Please consider to provide feedback.", MsgBoxStyle.Exclamation)
         End Try
         myProcess.Dispose()
 
