@@ -25,7 +25,7 @@ Public Class frmMain
                 myProcess.StartInfo.FileName = txtPath.Text
                 If Not myProcess.Start() Then Exit Try
                 intProcessID = myProcess.Id
-                Else
+            Else
                 myProcess.StartInfo.FileName = txtPath.Text
                 myProcess.StartInfo.Arguments = txtParams.Text
                 If Not myProcess.Start() Then Exit Try
@@ -93,7 +93,7 @@ Public Class frmMain
 
         If My.Application.CommandLineArgs.Count = 0 Then
             arrArgs = Nothing
-            Else
+        Else
             My.Application.CommandLineArgs.CopyTo(arrArgs, 0)
             txtPath.Text = arrArgs(0)
         End If
